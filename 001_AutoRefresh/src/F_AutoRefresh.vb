@@ -13,7 +13,7 @@ Public Class F_AutoRefresh
 
         Private SocketClient As System.Net.Sockets.Socket = Nothing
         Private DisplayText As String = ""
-        Private Client As ZenlaRix.AsyncClientStream = Nothing
+        Private Client As ADDISocket.AsyncClientStream = Nothing
 
         Private ChannelMask As ULong
         Private NbrOfChannel As UInteger
@@ -365,7 +365,7 @@ Public Class F_AutoRefresh
                 Dim ClientThread As System.Threading.Thread = Nothing
 
                 If RB_DataServer.Checked Then
-                    Client = New ZenlaRix.AsyncClientStream
+                    Client = New ADDISocket.AsyncClientStream
                     ' The frame size must match the layout that ClientThreadFct decodes, or every
                     ' read after the first is misaligned.
                     Client.SingleFramesSize = SocketRequestBytes

@@ -5,8 +5,8 @@ using System.Windows.Forms;
 using System.Text;
 using System.Text.RegularExpressions;
 
-using MinMax.MX370x;
-using MinMax.MXCommon;
+using SetOffset.MX370x;
+using SetOffset.MXCommon;
 
 namespace MinMax
 {
@@ -80,8 +80,8 @@ namespace MinMax
 		private System.Windows.Forms.RadioButton RB_Greater;
 		private System.Windows.Forms.RadioButton RB_Less;
 		
-		MXCommon.MXCommon MX_Global;
-		MX370x.MX370x MX_370x;
+		SetOffset.MXCommon.MXCommon MX_Global;
+		SetOffset.MX370x.MX370x MX_370x;
 		private System.ComponentModel.IContainer components;
 
 		
@@ -1158,8 +1158,8 @@ namespace MinMax
 		#region Sub F_MinMax_Load
 		private void F_MinMax_Load(object sender, System.EventArgs e)
 		{
-			MX_Global = new MinMax.MXCommon.MXCommon();
-			MX_370x = new MinMax.MX370x.MX370x();
+			MX_Global = new SetOffset.MXCommon.MXCommon();
+			MX_370x = new SetOffset.MX370x.MX370x();
 			// Timeout is in milliseconds, so each web-service call is abandoned after 2 seconds.
 			MX_Global.Timeout = 2000;
 			MX_370x.Timeout = 2000;

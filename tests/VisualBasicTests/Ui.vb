@@ -1,0 +1,80 @@
+Imports System.Reflection
+Imports System.Threading
+Imports NUnit.Framework
+
+<Assembly: Apartment(ApartmentState.STA)>
+
+''' <summary>
+''' Drives a program's form as a user does: it types into boxes, clicks buttons, waits while the
+''' form works, and closes every message box, keeping its text.
+''' </summary>
+Public NotInheritable Class Ui
+    Implements IDisposable
+
+    Public ReadOnly Form As Form
+    Public ReadOnly MessageBoxes As New List(Of String)
+    Private ReadOnly Closer As New System.Windows.Forms.Timer With {.Interval = 50}
+
+    Public Sub New(ByVal TheForm As Form)
+        Form = TheForm
+        AddHandler Closer.Tick, AddressOf CloseMessageBoxes
+        Closer.Start()
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each Box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToArray()
+            MessageBoxes.Add(CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
+            Box.Close()
+        Next
+    End Sub
+
+    Public Function [Get](Of T As Control)(ByVal Name As String) As T
+        Return CType(Form.Controls.Find(Name, True).Single(), T)
+    End Function
+
+    Public Function Text(ByVal Name As String) As String
+        Return [Get](Of Control)(Name).Text
+    End Function
+
+    Public Sub Type(ByVal Name As String, ByVal Value As String)
+        [Get](Of Control)(Name).Text = Value
+    End Sub
+
+    Public Sub Click(ByVal Name As String)
+        [Get](Of Button)(Name).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Types the address into the four IP boxes and asks for the module information.
+    ''' </summary>
+    Public Sub Connect(ByVal Address As String)
+        Dim Parts() As String = Address.Split("."c)
+        For i As Integer = 0 To 3
+            Type("TB_IPAddress_" & i, Parts(i))
+        Next
+        Click("B_GetModuleInformation")
+    End Sub
+
+    ''' <summary>
+    ''' Lets the form work until the condition holds; False when it did not within the time.
+    ''' </summary>
+    Public Function WaitFor(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Double = 10) As Boolean
+        Dim EndTime As DateTime = DateTime.Now.AddSeconds(Seconds)
+        While DateTime.Now < EndTime
+            Application.DoEvents()
+            If Condition() Then Return True
+            Thread.Sleep(10)
+        End While
+        Return Condition()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+        Application.DoEvents()
+        Closer.Dispose()
+        Form.Dispose()
+    End Sub
+End Class
