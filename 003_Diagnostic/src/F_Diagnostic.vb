@@ -90,19 +90,19 @@ Public Class F_Diagnostic
     End Sub
 
    
-    Private Sub TB_IPAddress_0_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_IPAddress_0_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_IPAddress_0.Enter
         TB_IPAddress_0.SelectAll()
     End Sub
 
-    Private Sub TB_IPAddress_1_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_IPAddress_1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_IPAddress_1.Enter
         TB_IPAddress_1.SelectAll()
     End Sub
 
-    Private Sub TB_IPAddress_2_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_IPAddress_2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_IPAddress_2.Enter
         TB_IPAddress_2.SelectAll()
     End Sub
 
-    Private Sub TB_IPAddress_3_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_IPAddress_3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_IPAddress_3.Enter
         TB_IPAddress_3.SelectAll()
     End Sub
 

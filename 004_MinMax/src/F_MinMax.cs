@@ -948,6 +948,7 @@ namespace MinMax
 			this.TB_IPAddress_3.Name = "TB_IPAddress_3";
 			this.TB_IPAddress_3.Size = new System.Drawing.Size(36, 21);
 			this.TB_IPAddress_3.TabIndex = 37;
+			this.TB_IPAddress_3.Enter += new System.EventHandler(this.TB_IPAddress_3_Enter);
 			// 
 			// TB_IPAddress_2
 			// 
@@ -957,6 +958,7 @@ namespace MinMax
 			this.TB_IPAddress_2.Name = "TB_IPAddress_2";
 			this.TB_IPAddress_2.Size = new System.Drawing.Size(36, 21);
 			this.TB_IPAddress_2.TabIndex = 36;
+			this.TB_IPAddress_2.Enter += new System.EventHandler(this.TB_IPAddress_2_Enter);
 			// 
 			// TB_IPAddress_1
 			// 
@@ -966,6 +968,7 @@ namespace MinMax
 			this.TB_IPAddress_1.Name = "TB_IPAddress_1";
 			this.TB_IPAddress_1.Size = new System.Drawing.Size(36, 21);
 			this.TB_IPAddress_1.TabIndex = 35;
+			this.TB_IPAddress_1.Enter += new System.EventHandler(this.TB_IPAddress_1_Enter);
 			// 
 			// TB_IPAddress_0
 			// 
@@ -976,6 +979,7 @@ namespace MinMax
 			this.TB_IPAddress_0.Name = "TB_IPAddress_0";
 			this.TB_IPAddress_0.Size = new System.Drawing.Size(36, 21);
 			this.TB_IPAddress_0.TabIndex = 34;
+			this.TB_IPAddress_0.Enter += new System.EventHandler(this.TB_IPAddress_0_Enter);
 			// 
 			// label1
 			// 

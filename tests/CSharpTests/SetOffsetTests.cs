@@ -1,4 +1,3 @@
-using System.Windows.Forms;
 using NUnit.Framework;
 using SetOffset;
 
@@ -12,10 +11,8 @@ namespace CSharpTests
 			using (var ui = new Ui(new F_SetOffset()))
 			{
 				ui.Connect("127.0.0.1");
-				Assert.That(ui.Text("L_MXModuleIdentifier"), Is.EqualTo("MX3701-8-ABC"));
-				Assert.That(ui.Text("L_NbrOfTransducerType"), Is.EqualTo("3"));
-				Assert.That(ui.Get<ComboBox>("CB_TransducerType").Items.Count, Is.EqualTo(3));
-				Assert.That(ui.Text("TB_TransducerTypeInfo"), Does.Contain("Half bridge 2 mm"));
+				ui.CheckModuleInformation();
+				Assert.That(ui.Get<System.Windows.Forms.Button>("B_StartSequence").Enabled, Is.True);
 				Assert.That(ui.MessageBoxes, Is.Empty);
 			}
 		}

@@ -70,6 +70,22 @@ namespace CSharpTests
 		}
 
 		/// <summary>
+		/// Checks what "Get module information" shows of the stand-in's module and its shipped
+		/// transducer table, then chooses the second type and checks its details.
+		/// </summary>
+		public void CheckModuleInformation()
+		{
+			Assert.That(Text("L_MXModuleIdentifier"), Is.EqualTo("MX3701-8-ABC"));
+			Assert.That(Text("L_NbrOfTransducerType"), Is.EqualTo("3"));
+			ComboBox types = Get<ComboBox>("CB_TransducerType");
+			Assert.That(types.Items.Cast<object>().Select(i => i.ToString()), Is.EqualTo(new[] { "Half bridge 2 mm", "LVDT 10 mm", "LVDT 50 mm" }));
+			Assert.That(Text("TB_TransducerTypeInfo"), Does.Contain("Half bridge 2 mm").And.Contain("10000 Hz").And.Contain("+/-2 mm"));
+			types.SelectedIndex = 1;
+			Application.DoEvents();
+			Assert.That(Text("TB_TransducerTypeInfo"), Does.Contain("Transducer Selection Index : 1").And.Contain("LVDT 10 mm").And.Contain("+/-10 mm"));
+		}
+
+		/// <summary>
 		/// Lets the form work until the condition holds; false when it did not within the time.
 		/// </summary>
 		public bool WaitFor(Func<bool> condition, double seconds = 10)

@@ -59,6 +59,21 @@ Public NotInheritable Class Ui
     End Sub
 
     ''' <summary>
+    ''' Checks what "Get module information" shows of the stand-in's module and its shipped
+    ''' transducer table, then chooses the second type and checks its details.
+    ''' </summary>
+    Public Sub CheckModuleInformation()
+        Assert.That(Text("L_MXModuleIdentifier"), [Is].EqualTo("MX3701-8-ABC"))
+        Assert.That(Text("L_NbrOfTransducerType"), [Is].EqualTo("3"))
+        Dim Types As ComboBox = [Get](Of ComboBox)("CB_TransducerType")
+        Assert.That(Types.Items.Cast(Of Object)().Select(Function(i) i.ToString()), [Is].EqualTo({"Half bridge 2 mm", "LVDT 10 mm", "LVDT 50 mm"}))
+        Assert.That(Text("TB_TransducerTypeInfo"), Does.Contain("Half bridge 2 mm").And.Contain("10000 Hz").And.Contain("+/-2 mm"))
+        Types.SelectedIndex = 1
+        Application.DoEvents()
+        Assert.That(Text("TB_TransducerTypeInfo"), Does.Contain("Transducer Selection Index : 1").And.Contain("LVDT 10 mm").And.Contain("+/-10 mm"))
+    End Sub
+
+    ''' <summary>
     ''' Lets the form work until the condition holds; False when it did not within the time.
     ''' </summary>
     Public Function WaitFor(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Double = 10) As Boolean
