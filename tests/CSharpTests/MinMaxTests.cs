@@ -1,4 +1,5 @@
 using System.Linq;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 using ModuleStandIn;
 using MinMax;
@@ -46,6 +47,76 @@ namespace CSharpTests
 			finally
 			{
 				other.Stop();
+			}
+		}
+	
+		/// <summary>
+		/// Connects (channels 1 to 4 checked, stop on channel 1), chooses time division 15, the
+		/// stop condition and the stop value, and starts.
+		/// </summary>
+		private static Ui Started(bool greater, string stopValue)
+		{
+			var ui = new Ui(new F_MinMax());
+			ui.Connect("127.0.0.1");
+			ui.Get<ComboBox>("CB_TimeDivision").SelectedItem = "15";
+			ui.Get<RadioButton>(greater ? "RB_Greater" : "RB_Less").Checked = true;
+			ui.Type("TB_StopValue", stopValue);
+			ui.Click("B_StartMinMax");
+			return ui;
+		}
+
+		/// <summary>
+		/// The min and max values on display, by channel number.
+		/// </summary>
+		private static ulong[][] MinMaxValues(Ui ui)
+		{
+			return Regex.Matches(ui.Text("Display"), @"Channel:(\d+) min value:  ([0-9A-F]+) Hex max value: ([0-9A-F]+) Hex").Cast<Match>()
+				.Select(m => new[] { ulong.Parse(m.Groups[1].Value), System.Convert.ToUInt64(m.Groups[2].Value, 16), System.Convert.ToUInt64(m.Groups[3].Value, 16) }).ToArray();
+		}
+
+		[Test]
+		public void RunOverSeveralChannelsEndsWhenTheCompareValueIsReached()
+		{
+			using (Ui ui = Started(true, "0"))
+			{
+				Assert.That(ui.WaitFor(() => ui.Text("Display").EndsWith("Compare value reach !")), Is.True);
+				Assert.That(MinMaxValues(ui).Select(v => v[0]), Is.EqualTo(new ulong[] { 1, 2, 3, 4 }));
+				Assert.That(ui.Get<Button>("B_StartMinMax").Enabled && !ui.Get<Button>("B_StopMinMax").Enabled, Is.True);
+				Assert.That(ui.Get<GroupBox>("GB_StopCondition").Enabled, Is.True);
+				Assert.That(ui.MessageBoxes, Is.Empty);
+			}
+		}
+
+		[Test]
+		public void ValuesWidenUntilStopEndsTheRun()
+		{
+			using (Ui ui = Started(false, "0"))
+			{
+				Assert.That(ui.WaitFor(() => MinMaxValues(ui).Length == 4), Is.True);
+				ulong[][] first = MinMaxValues(ui);
+				Assert.That(ui.WaitFor(() => MinMaxValues(ui).Zip(first, (now, then) => now[1] < then[1] || now[2] > then[2]).All(widened => widened)), Is.True);
+				Assert.That(MinMaxValues(ui).All(v => v[1] < v[2]), Is.True);
+				ui.Click("B_StopMinMax");
+				Assert.That(ui.Get<Button>("B_StartMinMax").Enabled, Is.True);
+				string stopped = ui.Text("Display");
+				ui.WaitFor(() => false, 0.3);
+				Assert.That(ui.Text("Display"), Is.EqualTo(stopped));
+				Assert.That(stopped, Does.Not.Contain("Compare value reach !"));
+				ui.Click("B_StartMinMax");
+				Assert.That(ui.Get<Button>("B_StopMinMax").Enabled, Is.True);
+				ui.Click("B_StopMinMax");
+				Assert.That(ui.MessageBoxes, Is.Empty);
+			}
+		}
+
+		[Test]
+		public void StopValueThatIsNotANumberStartsNothing()
+		{
+			using (Ui ui = Started(true, "one"))
+			{
+				ui.WaitFor(() => ui.MessageBoxes.Count > 0, 2);
+				Assert.That(ui.MessageBoxes.Single(), Does.StartWith("Exception occur : "));
+				Assert.That(ui.Get<Button>("B_StartMinMax").Enabled && !ui.Get<Button>("B_StopMinMax").Enabled, Is.True);
 			}
 		}
 	}
