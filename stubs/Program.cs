@@ -41,7 +41,17 @@ namespace ModuleStandIn
 			var dataServer = new StreamServer(address, 8989);
 			var eventServer = new StreamServer(address, 6363);
 			var module = new Module(moduleType, table, dataServer, eventServer);
-			return new SoapServer(address, 5555, module, dataServer, eventServer);
+			try
+			{
+				return new SoapServer(address, 5555, module, dataServer, eventServer);
+			}
+			catch (Exception)
+			{
+				// Another stand-in answers on this address: the stream ports are given back to it.
+				dataServer.Stop();
+				eventServer.Stop();
+				throw;
+			}
 		}
 	}
 }
