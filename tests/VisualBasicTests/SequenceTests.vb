@@ -65,6 +65,21 @@ Public Class SequenceTests
     End Sub
 
     <Test>
+    Public Sub DisplayLastShowsOneFramePerPacketWithRelativeTimeStampAndHexValues()
+        Using ui As Ui = Configured()
+            ui.Get(Of CheckBox)("CHB_DataFormatRelativeTimeStamp").Checked = True
+            ui.Click("B_StartSequence")
+            Assert.That(ui.WaitFor(Function() ui.Text("TB_Values") <> ""), [Is].True)
+            Dim Frame As Match = Regex.Match(ui.Text("TB_Values"), "^Time stamp: (.+)\.\d{3}\.\d{3} Channel Hex value\(s\) : ([0-9A-F]+) ([0-9A-F]+) ([0-9A-F]+)\r?\n$")
+            Assert.That(Frame.Success, [Is].True, ui.Text("TB_Values"))
+            Assert.That(DateTime.Parse(Frame.Groups(1).Value), [Is].LessThan(New DateTime(1970, 1, 1, 0, 1, 0)))
+            Assert.That(Frame.Groups(2).Value, [Is].EqualTo(Frame.Groups(4).Value))
+            ui.Click("B_StopSequence")
+            Assert.That(ui.MessageBoxes, [Is].Empty)
+        End Using
+    End Sub
+
+    <Test>
     Public Sub EmptyNumberOfSequencesStartsNothingAndLeavesTheFormUsable()
         Using ui As Ui = Configured()
             ui.Type("TB_NbrOfSequence", "")
