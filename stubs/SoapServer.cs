@@ -127,11 +127,6 @@ namespace ModuleStandIn
 			return int.Parse(Get(operation, name).Value, CultureInfo.InvariantCulture);
 		}
 
-		public double Double(string name)
-		{
-			return double.Parse(Get(operation, name).Value, CultureInfo.InvariantCulture);
-		}
-
 		/// <summary>
 		/// The items of the array field of a struct parameter, as text.
 		/// </summary>
