@@ -38,13 +38,17 @@ Public Class AutoRefreshTests
         Return If(Found.Success, Integer.Parse(Found.Groups(1).Value), -1)
     End Function
 
+    Private Shared Sub StartAndWaitForARisingCounter(ByVal ui As Ui)
+        ui.Click("B_StartAutoRefresh")
+        Assert.That(ui.WaitFor(Function() Counter(ui.Text("Display")) > 0), [Is].True)
+        Dim First As Integer = Counter(ui.Text("Display"))
+        Assert.That(ui.WaitFor(Function() Counter(ui.Text("Display")) > First + 5), [Is].True)
+    End Sub
+
     <Test>
     Public Sub SoapModePollsRisingCounterAndOneHexValueAChannel()
         Using ui As Ui = Configured()
-            ui.Click("B_StartAutoRefresh")
-            Assert.That(ui.WaitFor(Function() Counter(ui.Text("Display")) > 0), [Is].True)
-            Dim First As Integer = Counter(ui.Text("Display"))
-            Assert.That(ui.WaitFor(Function() Counter(ui.Text("Display")) > First + 5), [Is].True)
+            StartAndWaitForARisingCounter(ui)
             Assert.That(ui.Text("Display"), Does.Match("Channel value\(s\) : [0-9A-F]+ Hex [0-9A-F]+ Hex$"))
             ui.Click("B_StopAutoRefresh")
             Assert.That(ui.Get(Of Button)("B_StartAutoRefresh").Enabled And ui.Get(Of GroupBox)("GB_AutoRefreshConfig").Enabled, [Is].True)
@@ -58,10 +62,7 @@ Public Class AutoRefreshTests
             ui.Get(Of RadioButton)("RB_DataServer").Checked = True
             ui.Get(Of CheckBox)("CHB_DataFormatTimeStamp").Checked = True
             ui.Get(Of CheckBox)("CHB_DataFormatAnalogValue").Checked = True
-            ui.Click("B_StartAutoRefresh")
-            Assert.That(ui.WaitFor(Function() Counter(ui.Text("Display")) > 0), [Is].True)
-            Dim First As Integer = Counter(ui.Text("Display"))
-            Assert.That(ui.WaitFor(Function() Counter(ui.Text("Display")) > First + 5), [Is].True)
+            StartAndWaitForARisingCounter(ui)
             Dim Display As String = ui.Text("Display")
             Assert.That(Display, Does.StartWith("Time stamp: " & DateTime.UtcNow.ToString("d")))
             Dim Values As MatchCollection = Regex.Matches(Display, " (-?\d+\.\d{4}) mm")
