@@ -250,7 +250,7 @@ namespace ModuleStandIn
 		private int StartAutoRefresh(SoapArgs args)
 		{
 			var run = new Run(Type(args.ULong("ulTransducerSelection")), args.ULong("ulChannelMask"), args.ULong("ulOption1"));
-			if (run.Type == null || run.Mask == 0 || run.Mask >> channelCount != 0) return EINVAL;
+			if (run.Type == null || run.Mask == 0 || run.Mask >> channelCount != 0 || args.ULong("ulDivisionFactor") < 5) return EINVAL;
 			if (autoRefresh != null) return EBUSY;
 			run.Values = new ulong[17];
 			autoRefresh = run;
@@ -280,7 +280,7 @@ namespace ModuleStandIn
 				.Take((int)Math.Min(16, args.ULong("ulNbrOfChannel"))).ToArray();
 			ulong nbrOfSequence = args.ULong("ulNbrOfSequence");
 			ulong perTransfer = args.ULong("ulNbrMaxSequenceToTransfer");
-			if (run.Type == null || list.Length == 0 || list.Any(c => c >= channelCount) || perTransfer == 0) return EINVAL;
+			if (run.Type == null || list.Length == 0 || list.Any(c => c >= channelCount) || perTransfer == 0 || args.ULong("ulDivisionFactor") < 5) return EINVAL;
 			if (sequence != null) return EBUSY;
 			sequence = run;
 			DateTime start = DateTime.UtcNow;
@@ -315,7 +315,7 @@ namespace ModuleStandIn
 			ulong stopMask = args.ULong("ulStopChannelMask");
 			ulong condition = args.ULong("ulStopCondition");
 			ulong stopValue = args.ULong("ulStopValue");
-			if (run.Type == null || run.Mask == 0 || (run.Mask | stopMask) >> channelCount != 0) return EINVAL;
+			if (run.Type == null || run.Mask == 0 || (run.Mask | stopMask) >> channelCount != 0 || args.ULong("ulDivisionFactor") < 5) return EINVAL;
 			if (minMax != null) return EBUSY;
 			run.Min = new ulong[16];
 			run.Max = new ulong[16];

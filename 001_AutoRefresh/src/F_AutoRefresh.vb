@@ -33,7 +33,7 @@ Public Class F_AutoRefresh
                 Return Convert.ToInt32(My_Match.Groups(1).Value)
             End If
 
-            My_Match = Regex.Match(s_ModuleType, "MX37[0-9]+-[a-zA-Z]+-([0-9]+)")
+            My_Match = Regex.Match(s_ModuleType, "MX37[0-9]+-[a-zA-Z]+-(?:[a-zA-Z]+-)?([0-9]+)")
             If My_Match.Success Then
                 Return Convert.ToInt32(My_Match.Groups(1).Value)
             End If
@@ -396,7 +396,7 @@ Public Class F_AutoRefresh
                                                             ChannelMask, _
                                                             System.Convert.ToUInt64(CB_AverageMode.SelectedIndex), _
                                                             System.Convert.ToUInt64(TB_AverageValue.Text), _
-                                                            System.Convert.ToUInt64(CB_TimeDivision.SelectedItem), _
+                                                            System.Convert.ToUInt64(CB_TimeDivision.Text), _
                                                             System.Convert.ToUInt64(ui_TriggerConfig), _
                                                             System.Convert.ToUInt64(TB_HardwareTriggerCount.Text), _
                                                             0, _
@@ -466,7 +466,7 @@ Public Class F_AutoRefresh
                 End If
 
                 Try
-                    SocketClient.Disconnect(False)
+                    If SocketClient.Connected Then SocketClient.Disconnect(False)
                     SocketClient.Close()
                     SocketClient = Nothing
                     GC.Collect()

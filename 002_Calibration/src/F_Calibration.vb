@@ -45,7 +45,7 @@ Public Class F_Calibration
             Return Convert.ToInt32(m.Groups(1).Value)
         End If
 
-        m = Regex.Match(s_ModuleType, "MX37[0-9]+-[a-zA-Z]+-([0-9]+)")  ' x-type-N
+        m = Regex.Match(s_ModuleType, "MX37[0-9]+-[a-zA-Z]+-(?:[a-zA-Z]+-)?([0-9]+)")  ' x-type-[active-]N
         If m.Success Then
             Return Convert.ToInt32(m.Groups(1).Value)
         End If
@@ -246,10 +246,9 @@ Public Class F_Calibration
         Dim ul_GainVoltageHz2 As Integer
         Dim ul_ref_TransducerIndex As ULong
 
-        Dim l_PreSetPosition As ULong = Convert.ToUInt64(CB_TransducerType.SelectedIndex)
-
         TB_Values.Clear()
         Try
+            Dim l_PreSetPosition As ULong = Convert.ToUInt64(CB_TransducerType.SelectedIndex)
 
             ' Type information is read again so the start uses the range and index currently
             ' stored on the module for the selected type.
@@ -356,9 +355,9 @@ Public Class F_Calibration
                 Exit Sub
             End If
         Catch ex As Exception
-            ' After an exception, ul_CurrentStatus keeps its default of 0. The line at the end
-            ' then resets ul_LastStatus to 0, so the next real status is treated as newly entered.
+            ' The tick ends here, so ul_LastStatus keeps the last status the module reported.
             TB_Values.Text = "Exception occur : " + ex.Message + Environment.NewLine
+            Exit Sub
         End Try
 
         'Scan the status value for display actualisation

@@ -41,7 +41,7 @@ Public Class F_Diagnostic
 
         ' Now try the other one "MX370x-yyyToken-xx"
 
-        mExp = New Regex("MX37[0-9]+-[a-zA-Z]+-([0-9]+)")
+        mExp = New Regex("MX37[0-9]+-[a-zA-Z]+-(?:[a-zA-Z]+-)?([0-9]+)")
 
             m = mExp.Match(s_ModuleType)
         If m.Success Then
@@ -280,6 +280,7 @@ Public Class F_Diagnostic
 
 
         Catch ex As Exception
+            SocketClient.Close()
             TB_Event.Text = "Exception occur : " + ex.Message
         End Try
 
@@ -319,8 +320,8 @@ Public Class F_Diagnostic
         Dim Status As Byte() = New Byte(1) {}
         Try
 
-            ' Each read is guarded by DataAvailable so that Read never blocks the UI thread the
-            ' timer runs on.
+            ' The first read is guarded by DataAvailable so that an empty poll never blocks the
+            ' UI thread the timer runs on.
             If Stream.DataAvailable Then
                 nbyteread = Stream.Read(id_HeartBeatBuffer, 0, 1)
             End If
@@ -328,15 +329,19 @@ Public Class F_Diagnostic
             ' When no byte was waiting, the freshly allocated buffer still holds 0, so an empty
             ' poll takes this branch and reads nothing. Any nonzero first byte ends monitoring.
             If (id_HeartBeatBuffer(0) = 0) Then
-                If Stream.DataAvailable Then
+                If nbyteread = 1 Then
+                    ' The rest of a frame can come in later packets, so it is waited for here.
                     nbyteread = Stream.Read(Buffer, 0, 1)
-                    If Stream.DataAvailable Then
-                        ' The upper bound is the length byte, so the array is one element longer
-                        ' than the payload. A length of 2 gives indices 0 to 2, and the read fills
-                        ' 0 and 1.
-                        ReDim Status(Buffer(0))
-                        nbyteread = Stream.Read(Status, 0, Buffer(0))
-                    End If
+                    ' The upper bound is the length byte, so the array is one element longer
+                    ' than the payload. A length of 2 gives indices 0 to 2, and the reads fill
+                    ' 0 and 1.
+                    ReDim Status(Buffer(0))
+                    nbyteread = 0
+                    Do While nbyteread < Buffer(0)
+                        Dim Count As Integer = Stream.Read(Status, nbyteread, Buffer(0) - nbyteread)
+                        If Count = 0 Then Exit Do
+                        nbyteread += Count
+                    Loop
                 End If
             Else
                 TB_Event.Text = TB_Event.Text + "Event format not recognized" + Environment.NewLine
@@ -349,8 +354,8 @@ Public Class F_Diagnostic
             B_Stop_Click(sender, e)
         End Try
 
-        ' An event is reported only when the whole payload came in one read. Status(0) holds the
-        ' event kind and Status(1) its status value.
+        ' An event is reported only when the whole payload came in. Status(0) holds the event
+        ' kind and Status(1) its status value.
         If (nbyteread = Buffer(0)) Then
             If (Status(0) = S_IODRIVER) Then
                 TB_Event.Text = TB_Event.Text + "ioDriver event received, Status :" + Status(1).ToString() + Environment.NewLine

@@ -1146,7 +1146,7 @@ namespace MinMax
 				return Convert.ToUInt32(result.Groups[1].Value);
 			}
 
-			result = Regex.Match( s_ModuleType, @"MX37[0-9]+-[a-zA-Z]+-([0-9]+)" );
+			result = Regex.Match( s_ModuleType, @"MX37[0-9]+-[a-zA-Z]+-(?:[a-zA-Z]+-)?([0-9]+)" );
 			if (result.Success)
 			{
 				return Convert.ToUInt32(result.Groups[1].Value);
@@ -1417,7 +1417,7 @@ namespace MinMax
 				// catch below reports it, and the timers stay off.
 				i_Result = MX_370x.TransducerInitAndStartMinMaxAcquisition(	ul_TransducerSelectionIndex,
 																			ChannelMask, 
-																			Convert.ToUInt64(CB_TimeDivision.SelectedItem),
+																			Convert.ToUInt64(CB_TimeDivision.Text),
 																			StopChannelMask,
 																			ul_mode,
 																			Convert.ToUInt64(TB_StopValue.Text),
@@ -1510,7 +1510,16 @@ namespace MinMax
 			ulong  ul_Tmp;
 			
 			str_Temp="";
-			i_Result = MX_370x.TransducerGetMinMaxStatus(out ul_Matched, out ul_PLD_Overflow, out ul_MIN_Value, out ul_MAX_Value);
+			try
+			{
+				i_Result = MX_370x.TransducerGetMinMaxStatus(out ul_Matched, out ul_PLD_Overflow, out ul_MIN_Value, out ul_MAX_Value);
+			}
+			catch (Exception exec)
+			{
+				B_StopMinMax_Click(sender, null);
+				MessageBox.Show("Exception occur : " + exec.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
+				return;
+			}
 			// Stop before showing the message box: the box runs its own message loop, and a
 			// still-enabled ReadTimer would keep polling and could open more boxes behind it.
 			if(i_Result!=0)

@@ -37,7 +37,7 @@ Public Class F_Sequence
         ' The patterns are unanchored and tried in this order, so the first that matches wins. For
         ' "MX3716-8-Ua" the first one returns 8, the digits right after the first dash.
         Dim reMXTransducerCardWithNumberOnTheRight As Match = Regex.Match(s_ModuleType, "MX37[0-9]+-([0-9]+)-[a-zA-Z]+")
-        Dim reMXTransducerCardWithNumberAtTheEnd As Match = Regex.Match(s_ModuleType, "MX37[0-9]+-[a-zA-Z]+-([0-9]+)")
+        Dim reMXTransducerCardWithNumberAtTheEnd As Match = Regex.Match(s_ModuleType, "MX37[0-9]+-[a-zA-Z]+-(?:[a-zA-Z]+-)?([0-9]+)")
 
         Dim reMSXTransducerCard As Match = Regex.Match(s_ModuleType, "MSX-E37[0-9]+-DIO-[a-zA-Z]+-([0-9]+)")
 
@@ -326,38 +326,38 @@ Public Class F_Sequence
         ' both come from the same text box.
         Client.NbrOfFrames = Convert.ToInt32(TB_NbrMaxOfSeqToTransfer.Text.ToString(), 10)
 
-        ulTransducerType = GetTransducerTypeInfo()
-
-
-        ' SelectedIndex is the channel count minus 1, so this fills exactly channel-count entries.
-        ' Each channel combo box index is one less than the channel number it shows.
-        For i As Integer = 0 To CInt(CB_NbrOfChannels.SelectedIndex)
-            s_sa_ulChannelList.ulValue(i) = Convert.ToUInt64(s_CB_Sequence(i).SelectedIndex)
-        Next i
-
-
-        ' Trigger
-        If CB_TriggerMask.SelectedIndex = 1 Then
-            ' Digital input trigger: trigger mode plus 1 in the low bits (1 single shot, 2
-            ' sequence) and edge plus 1 from bit 6 (rising 64, falling 128, both 192). Sequence
-            ' mode on a falling edge gives 2 + 128 = 130.
-            ulSequenceEvent = Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1
-            ulSequenceEvent += Convert.ToInt64(Convert.ToUInt64(CB_HardwareTriggerEdge.SelectedIndex) + 1) << 6
-        End If
-        If CB_TriggerMask.SelectedIndex = 2 Then
-            ' Synchro trigger: trigger mode plus 1 from bit 8, so single shot gives 256 and
-            ' sequence 512; no edge bits are set.
-            ulSequenceEvent = Convert.ToInt64(Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1) << 8
-        End If
-        If CB_TriggerMode.SelectedIndex = 1 And CB_TriggerMask.SelectedIndex <> 0 Then
-            ulNbrOfSeqInEachTrigger = Convert.ToUInt64(TB_NbrOfSeqForEachTrigger.Text)
-        End If
-
-
-
-
-        ' Create the CALLALOR Socket client
         Try
+            ulTransducerType = GetTransducerTypeInfo()
+
+
+            ' SelectedIndex is the channel count minus 1, so this fills exactly channel-count entries.
+            ' Each channel combo box index is one less than the channel number it shows.
+            For i As Integer = 0 To CInt(CB_NbrOfChannels.SelectedIndex)
+                s_sa_ulChannelList.ulValue(i) = Convert.ToUInt64(s_CB_Sequence(i).SelectedIndex)
+            Next i
+
+
+            ' Trigger
+            If CB_TriggerMask.SelectedIndex = 1 Then
+                ' Digital input trigger: trigger mode plus 1 in the low bits (1 single shot, 2
+                ' sequence) and edge plus 1 from bit 6 (rising 64, falling 128, both 192). Sequence
+                ' mode on a falling edge gives 2 + 128 = 130.
+                ulSequenceEvent = Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1
+                ulSequenceEvent += Convert.ToInt64(Convert.ToUInt64(CB_HardwareTriggerEdge.SelectedIndex) + 1) << 6
+            End If
+            If CB_TriggerMask.SelectedIndex = 2 Then
+                ' Synchro trigger: trigger mode plus 1 from bit 8, so single shot gives 256 and
+                ' sequence 512; no edge bits are set.
+                ulSequenceEvent = Convert.ToInt64(Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1) << 8
+            End If
+            If CB_TriggerMode.SelectedIndex = 1 And CB_TriggerMask.SelectedIndex <> 0 Then
+                ulNbrOfSeqInEachTrigger = Convert.ToUInt64(TB_NbrOfSeqForEachTrigger.Text)
+            End If
+
+
+
+
+            ' Create the CALLALOR Socket client
             ' Close the TCP/IP client connection if already opened with a MXSocketServer
             SocketClient = Nothing
 
@@ -386,11 +386,10 @@ Public Class F_Sequence
             ' disabled while running.
             DisplayOnlyLast = RB_DisplayLast.Checked
             Dim erreur As Integer
-            ' The time division list starts at "5", so index 0 maps to 5 and index 10 to 15.
             erreur = MX_370x.TransducerInitAndStartSequence(ulTransducerType, _
             Convert.ToUInt64(CB_NbrOfChannels.SelectedItem), _
             s_sa_ulChannelList, _
-            Convert.ToUInt64(CB_TimeDivision.SelectedIndex + 5), _
+            Convert.ToUInt64(CB_TimeDivision.Text), _
             Convert.ToUInt64(TB_NbrOfSequence.Text), _
             Convert.ToUInt64(TB_NbrMaxOfSeqToTransfer.Text), _
             Convert.ToUInt64(CB_DelayMode.SelectedIndex), _
@@ -456,7 +455,7 @@ Public Class F_Sequence
 
             ' Close the connection to the MXSocketServer
             Try
-                SocketClient.Shutdown(SocketShutdown.Both)
+                If SocketClient.Connected Then SocketClient.Shutdown(SocketShutdown.Both)
                 SocketClient.Close()
                 SocketClient = Nothing
                 GC.Collect()

@@ -1401,7 +1401,7 @@ namespace SetOffset
 			// caller then assumes 16.
 			m_RegularMatched = System.Text.RegularExpressions.Regex.Match(s_ModuleType,"MX37[0-9]+-([0-9]+)-[a-zA-Z]+");
 			if(m_RegularMatched.Success) return(Convert.ToInt32(m_RegularMatched.Groups[1].Value));
-			m_RegularMatched = System.Text.RegularExpressions.Regex.Match(s_ModuleType,"MX37[0-9]+-[a-zA-Z]+-([0-9]+)");
+			m_RegularMatched = System.Text.RegularExpressions.Regex.Match(s_ModuleType,"MX37[0-9]+-[a-zA-Z]+-(?:[a-zA-Z]+-)?([0-9]+)");
 			if(m_RegularMatched.Success) return(Convert.ToInt32(m_RegularMatched.Groups[1].Value));
 			m_RegularMatched = System.Text.RegularExpressions.Regex.Match(s_ModuleType,"MSX-E37[0-9]+-DIO-[a-zA-Z]+-([0-9]+)");
 			if(m_RegularMatched.Success) return(Convert.ToInt32(m_RegularMatched.Groups[1].Value));
@@ -1680,19 +1680,19 @@ namespace SetOffset
 			
 			
 			
-			TransducerTypeIndex=GetTransducerTypeInfo();
-
-			for(i=0;i<=CB_NbrOfChannels.SelectedIndex;i++)
-			{     
-				// Channel combo items start at "1", so SelectedIndex is the zero-based channel
-				// number that indexes dOffset.
-				ab_ChannelList.ulValue[i]=Convert.ToUInt64(s_CB_Sequence[i].SelectedIndex);
-				this.channelList[i] = ab_ChannelList.ulValue[i];
-			}
-
-
 			try
 			{
+				TransducerTypeIndex=GetTransducerTypeInfo();
+
+				for(i=0;i<=CB_NbrOfChannels.SelectedIndex;i++)
+				{     
+					// Channel combo items start at "1", so SelectedIndex is the zero-based channel
+					// number that indexes dOffset.
+					ab_ChannelList.ulValue[i]=Convert.ToUInt64(s_CB_Sequence[i].SelectedIndex);
+					this.channelList[i] = ab_ChannelList.ulValue[i];
+				}
+
+
 				if(SocketClient != null)SocketClient = null;
 				SocketClient = new Socket(AddressFamily.InterNetwork,SocketType.Stream,ProtocolType.Tcp);
                 // The receive buffer is 1 MiB.
@@ -1707,7 +1707,7 @@ namespace SetOffset
 				err=MX_370x.TransducerInitAndStartSequence(TransducerTypeIndex,
 					Convert.ToUInt64(CB_NbrOfChannels.SelectedItem),//NbrOfChannel,
 					ab_ChannelList,
-					Convert.ToUInt64(CB_TimeDivision.SelectedIndex+5),//Time division must be 5 or more									 
+					Convert.ToUInt64(CB_TimeDivision.Text),//Time division must be 5 or more									 
 					0,//TriggerMask
 					10,
 					0,
@@ -1764,7 +1764,7 @@ namespace SetOffset
 				if(Client != null)Client.Stoop();
 				try
 				{
-					SocketClient.Shutdown(SocketShutdown.Both);
+					if(SocketClient.Connected)SocketClient.Shutdown(SocketShutdown.Both);
 					SocketClient.Close();
 					SocketClient = null;
 					GC.Collect();

@@ -51,14 +51,14 @@ namespace CSharpTests
 		}
 	
 		/// <summary>
-		/// Connects (channels 1 to 4 checked, stop on channel 1), chooses time division 15, the
-		/// stop condition and the stop value, and starts.
+		/// Connects (channels 1 to 4 checked, stop on channel 1), types time division 20, chooses
+		/// the stop condition and the stop value, and starts.
 		/// </summary>
-		private static Ui Started(bool greater, string stopValue)
+		private static Ui Started(bool greater, string stopValue, string address = "127.0.0.1")
 		{
 			var ui = new Ui(new F_MinMax());
-			ui.Connect("127.0.0.1");
-			ui.Get<ComboBox>("CB_TimeDivision").SelectedItem = "15";
+			ui.Connect(address);
+			ui.TypeIntoComboBox("CB_TimeDivision", "20");
 			ui.Get<RadioButton>(greater ? "RB_Greater" : "RB_Less").Checked = true;
 			ui.Type("TB_StopValue", stopValue);
 			ui.Click("B_StartMinMax");
@@ -106,6 +106,27 @@ namespace CSharpTests
 				Assert.That(ui.Get<Button>("B_StopMinMax").Enabled, Is.True);
 				ui.Click("B_StopMinMax");
 				Assert.That(ui.MessageBoxes, Is.Empty);
+			}
+		}
+
+		[Test]
+		public void ModuleThatStopsAnsweringEndsTheRunWithTheError()
+		{
+			SoapServer other = Program.Start("127.0.0.2", "MX3701-8-ABC", StandIn.CopyOfTable());
+			try
+			{
+				using (Ui ui = Started(false, "0", "127.0.0.2"))
+				{
+					Assert.That(ui.Get<Button>("B_StopMinMax").Enabled, Is.True);
+					other.Stop();
+					Assert.That(ui.WaitFor(() => ui.MessageBoxes.Count > 0), Is.True);
+					Assert.That(ui.MessageBoxes.First(), Does.StartWith("Exception occur : "));
+					Assert.That(ui.Get<Button>("B_StartMinMax").Enabled && !ui.Get<Button>("B_StopMinMax").Enabled, Is.True);
+				}
+			}
+			finally
+			{
+				other.Stop();
 			}
 		}
 

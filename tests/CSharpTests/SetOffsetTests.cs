@@ -22,7 +22,8 @@ namespace CSharpTests
 		}
 
 		/// <summary>
-		/// Connects and chooses the 10 mm type and the channel list 2, 5, 3, in mm.
+		/// Connects, chooses the 10 mm type and the channel list 2, 5, 3, in mm, and types time
+		/// division 20.
 		/// </summary>
 		private static Ui Configured()
 		{
@@ -33,6 +34,7 @@ namespace CSharpTests
 			ui.Get<ComboBox>("CB_Sequence0").SelectedIndex = 1;
 			ui.Get<ComboBox>("CB_Sequence1").SelectedIndex = 4;
 			ui.Get<ComboBox>("CB_Sequence2").SelectedIndex = 2;
+			ui.TypeIntoComboBox("CB_TimeDivision", "20");
 			return ui;
 		}
 
@@ -75,6 +77,21 @@ namespace CSharpTests
 				double[] reset = Reading(ui);
 				Assert.That(reset.Zip(positions, (now, before) => Math.Abs(now - before)), Has.All.LessThan(1));
 				Assert.That(ui.MessageBoxes, Is.Empty);
+			}
+		}
+
+		[Test]
+		public void TypedTransducerNameStartsNothingAndLeavesTheFormUsable()
+		{
+			using (Ui ui = Configured())
+			{
+				ui.TypeIntoComboBox("CB_TransducerType", "LVDT");
+				ui.Click("B_StartSequence");
+				ui.WaitFor(() => ui.MessageBoxes.Count > 0, 2);
+				Assert.That(ui.MessageBoxes.Single(), Does.StartWith("Exception occur : "));
+				Assert.That(ui.Get<Button>("B_StartSequence").Enabled && !ui.Get<Button>("B_StopSequence").Enabled, Is.True);
+				ui.Get<ComboBox>("CB_TransducerType").SelectedIndex = 1;
+				Assert.That(Reading(ui), Has.Length.EqualTo(3));
 			}
 		}
 

@@ -53,6 +53,20 @@ namespace CSharpTests
 			Get<Control>(name).Text = text;
 		}
 
+		/// <summary>
+		/// Types the text over the combo box's text, as a user does at the keyboard: each character
+		/// reaches its edit box (under Mono, the field textbox_ctrl) as a WM_CHAR message.
+		/// </summary>
+		public void TypeIntoComboBox(string name, string text)
+		{
+			var edit = (TextBox)typeof(ComboBox).GetField("textbox_ctrl", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(Get<ComboBox>(name));
+			edit.Focus();
+			edit.SelectAll();
+			MethodInfo wndProc = typeof(Control).GetMethod("WndProc", BindingFlags.NonPublic | BindingFlags.Instance);
+			foreach (char key in text) wndProc.Invoke(edit, new object[] { Message.Create(edit.Handle, 0x102, (IntPtr)key, IntPtr.Zero) });
+			Application.DoEvents();
+		}
+
 		public void Click(string name)
 		{
 			Get<Button>(name).PerformClick();

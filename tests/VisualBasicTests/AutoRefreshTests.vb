@@ -18,8 +18,8 @@ Public Class AutoRefreshTests
     End Sub
 
     ''' <summary>
-    ''' Connects and chooses the first type, channels 1 and 3, no average, time division 15 and
-    ''' no trigger.
+    ''' Connects and chooses the first type, channels 1 and 3, no average and no trigger, and types
+    ''' time division 20.
     ''' </summary>
     Private Shared Function Configured() As Ui
         Dim ui As New Ui(New F_AutoRefresh())
@@ -28,8 +28,8 @@ Public Class AutoRefreshTests
             ui.Get(Of CheckBox)("CHB_Channel" & i).Checked = (i = 1 Or i = 3)
         Next
         ui.Get(Of ComboBox)("CB_AverageMode").SelectedIndex = 0
-        ui.Get(Of ComboBox)("CB_TimeDivision").SelectedItem = "15"
         ui.Get(Of ComboBox)("CB_TriggerMask").SelectedIndex = 0
+        ui.TypeIntoComboBox("CB_TimeDivision", "20")
         Return ui
     End Function
 

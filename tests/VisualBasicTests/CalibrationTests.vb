@@ -75,4 +75,15 @@ Public Class CalibrationTests
             Assert.That(ui.Get(Of Button)("B_BreakCalibration").Enabled, [Is].False)
         End Using
     End Sub
+
+    <Test>
+    Public Sub TypedTransducerNameStartsNothing()
+        Using ui As New Ui(New F_Calibration())
+            ui.Connect("127.0.0.1")
+            ui.TypeIntoComboBox("CB_TransducerType", "LVDT")
+            ui.Click("B_StartCalibration")
+            Assert.That(ui.Text("TB_Values"), Does.StartWith("Exception occur : "))
+            Assert.That(ui.Get(Of Button)("B_StartCalibration").Enabled And Not ui.Get(Of Button)("B_BreakCalibration").Enabled, [Is].True)
+        End Using
+    End Sub
 End Class

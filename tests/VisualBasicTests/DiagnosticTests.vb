@@ -1,3 +1,4 @@
+Imports System.Threading
 Imports NUnit.Framework
 Imports Diagnostic
 
@@ -67,5 +68,29 @@ Public Class DiagnosticTests
             Assert.That(ui.Text("TB_Event"), Does.StartWith("Exception occur : "))
             Assert.That(ui.Get(Of Button)("B_Start").Enabled, [Is].True)
         End Using
+    End Sub
+
+    <Test>
+    Public Sub EventThatComesInSeveralPacketsIsShown()
+        Dim Events As New ModuleStandIn.StreamServer("127.0.0.2", 6363)
+        Try
+            Using ui As New Ui(New F_Diagnostic())
+                ui.Connect("127.0.0.1")
+                ui.Type("TB_IPAddress_3", "2")
+                ui.Click("B_Start")
+                Dim Sender As New Thread(Sub()
+                                             For Each Part As Byte() In {New Byte() {0}, New Byte() {2}, New Byte() {2, 1}}
+                                                 Thread.Sleep(300)
+                                                 Events.Send(Part)
+                                             Next
+                                         End Sub)
+                Sender.Start()
+                Assert.That(ui.WaitFor(Function() ui.Text("TB_Event").Contains("ioDriver event received, Status :1")), [Is].True, ui.Text("TB_Event"))
+                Assert.That(ui.Get(Of Button)("B_Stop").Enabled, [Is].True)
+                ui.Click("B_Stop")
+            End Using
+        Finally
+            Events.Stop()
+        End Try
     End Sub
 End Class

@@ -15,8 +15,8 @@ Public Class SequenceTests
     End Sub
 
     ''' <summary>
-    ''' Connects and chooses the first type, the channel list 2, 5, 2, time division 15, no delay
-    ''' and no trigger.
+    ''' Connects and chooses the first type, the channel list 2, 5, 2, no delay and no trigger, and
+    ''' types time division 20.
     ''' </summary>
     Private Shared Function Configured() As Ui
         Dim ui As New Ui(New F_Sequence())
@@ -25,10 +25,10 @@ Public Class SequenceTests
         ui.Get(Of ComboBox)("CB_Sequence0").SelectedIndex = 1
         ui.Get(Of ComboBox)("CB_Sequence1").SelectedIndex = 4
         ui.Get(Of ComboBox)("CB_Sequence2").SelectedIndex = 1
-        ui.Get(Of ComboBox)("CB_TimeDivision").SelectedItem = "15"
         ui.Get(Of ComboBox)("CB_DelayMode").SelectedIndex = 0
         ui.Get(Of ComboBox)("CB_DelayTimeUnit").SelectedIndex = 0
         ui.Get(Of ComboBox)("CB_TriggerMask").SelectedIndex = 0
+        ui.TypeIntoComboBox("CB_TimeDivision", "20")
         Return ui
     End Function
 
@@ -92,6 +92,21 @@ Public Class SequenceTests
             Assert.That(ui.WaitFor(Function() ui.Text("TB_Values").StartsWith("Channel Hex value(s) :")), [Is].True)
             ui.Click("B_StopSequence")
             Assert.That(ui.MessageBoxes.Count, [Is].EqualTo(1))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub TypedTransducerNameStartsNothingAndLeavesTheFormUsable()
+        Using ui As Ui = Configured()
+            ui.TypeIntoComboBox("CB_TransducerType", "LVDT")
+            ui.Click("B_StartSequence")
+            ui.WaitFor(Function() ui.MessageBoxes.Count > 0, 2)
+            Assert.That(ui.MessageBoxes.Single(), Does.StartWith("Exception occur : "))
+            Assert.That(ui.Get(Of Button)("B_StartSequence").Enabled And Not ui.Get(Of Button)("B_StopSequence").Enabled, [Is].True)
+            ui.Get(Of ComboBox)("CB_TransducerType").SelectedIndex = 0
+            ui.Click("B_StartSequence")
+            Assert.That(ui.WaitFor(Function() ui.Text("TB_Values").StartsWith("Channel Hex value(s) :")), [Is].True)
+            ui.Click("B_StopSequence")
         End Using
     End Sub
 End Class

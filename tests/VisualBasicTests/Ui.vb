@@ -42,6 +42,21 @@ Public NotInheritable Class Ui
         [Get](Of Control)(Name).Text = Value
     End Sub
 
+    ''' <summary>
+    ''' Types the text over the combo box's text, as a user does at the keyboard: each character
+    ''' reaches its edit box (under Mono, the field textbox_ctrl) as a WM_CHAR message.
+    ''' </summary>
+    Public Sub TypeIntoComboBox(ByVal Name As String, ByVal Typed As String)
+        Dim Edit As TextBox = CType(GetType(ComboBox).GetField("textbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue([Get](Of ComboBox)(Name)), TextBox)
+        Edit.Focus()
+        Edit.SelectAll()
+        Dim WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each Key As Char In Typed
+            WndProc.Invoke(Edit, New Object() {Message.Create(Edit.Handle, &H102, New IntPtr(AscW(Key)), IntPtr.Zero)})
+        Next
+        Application.DoEvents()
+    End Sub
+
     Public Sub Click(ByVal Name As String)
         [Get](Of Button)(Name).PerformClick()
         Application.DoEvents()
