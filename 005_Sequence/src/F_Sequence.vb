@@ -321,12 +321,12 @@ Public Class F_Sequence
         Client.SingleFramesSize += Convert.ToInt32(CHB_DataFormatRelativeTimeStamp.Checked) * 2 'time stamp on 8 byte = 2 ulong
         Client.SingleFramesSize += Convert.ToInt32(CHB_DataFormatSequenceCounter.Checked) * 1 ' the sequence counter
         Client.SingleFramesSize *= 4 'The SingleFrameSize parameter is express in byte number
-        ' The parser reads NbrOfFrames frames from every buffer, at offset k * SingleFramesSize,
-        ' so this must equal the max number of sequences to transfer sent to the module below;
-        ' both come from the same text box.
-        Client.NbrOfFrames = Convert.ToInt32(TB_NbrMaxOfSeqToTransfer.Text.ToString(), 10)
-
         Try
+            ' The parser reads NbrOfFrames frames from every buffer, at offset k * SingleFramesSize,
+            ' so this must equal the max number of sequences to transfer sent to the module below;
+            ' both come from the same text box.
+            Client.NbrOfFrames = Convert.ToInt32(TB_NbrMaxOfSeqToTransfer.Text.ToString(), 10)
+
             ulTransducerType = GetTransducerTypeInfo()
 
 

@@ -96,12 +96,15 @@ Public Class SequenceTests
     End Sub
 
     <Test>
-    Public Sub TypedTransducerNameStartsNothingAndLeavesTheFormUsable()
+    Public Sub EmptyTransferCountOrTypedTransducerNameStartsNothingAndLeavesTheFormUsable()
         Using ui As Ui = Configured()
+            ui.Type("TB_NbrMaxOfSeqToTransfer", "")
+            ui.Click("B_StartSequence")
+            ui.Type("TB_NbrMaxOfSeqToTransfer", "10")
             ui.TypeIntoComboBox("CB_TransducerType", "LVDT")
             ui.Click("B_StartSequence")
-            ui.WaitFor(Function() ui.MessageBoxes.Count > 0, 2)
-            Assert.That(ui.MessageBoxes.Single(), Does.StartWith("Exception occur : "))
+            ui.WaitFor(Function() ui.MessageBoxes.Count > 1, 2)
+            Assert.That(ui.MessageBoxes, Has.Count.EqualTo(2).And.All.StartWith("Exception occur : "))
             Assert.That(ui.Get(Of Button)("B_StartSequence").Enabled And Not ui.Get(Of Button)("B_StopSequence").Enabled, [Is].True)
             ui.Get(Of ComboBox)("CB_TransducerType").SelectedIndex = 0
             ui.Click("B_StartSequence")
