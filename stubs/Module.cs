@@ -351,7 +351,7 @@ namespace ModuleStandIn
 		/// </summary>
 		private void StartTicks(ulong timeDivision, Func<bool> tick)
 		{
-			double period = Math.Max(1, timeDivision);
+			double period = timeDivision;
 			new Thread(() =>
 			{
 				Stopwatch watch = Stopwatch.StartNew();
