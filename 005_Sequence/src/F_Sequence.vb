@@ -56,7 +56,7 @@ Public Class F_Sequence
 #Region " Form load/close "
 
     ' This procedure is call when the program is launch
-    Private Sub F_Calibration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F_Sequence_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         MX_Global.Timeout = 2000
 
@@ -68,7 +68,7 @@ Public Class F_Sequence
         CB_Sequence10, CB_Sequence11, CB_Sequence12, CB_Sequence13, CB_Sequence14, CB_Sequence15}
     End Sub
 
-    Private Sub F_Calibration_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub F_Sequence_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         DisplayTimer.Enabled = False
 
         ' Only a running sequence has Start disabled and Stop enabled.

@@ -1357,9 +1357,9 @@ namespace SetOffset
 			this.Icon = ((System.Drawing.Icon)(resources.GetObject("$this.Icon")));
 			this.Name = "F_SetOffset";
 			this.Text = "SetOffset C#";
-			this.Load += new System.EventHandler(this.F_Sequence_Load);
-			this.Closed += new System.EventHandler(this.F_Sequence_Closed);
-			this.FormClosed += new System.Windows.Forms.FormClosedEventHandler(this.F_Sequence_FormClosed);
+			this.Load += new System.EventHandler(this.F_SetOffset_Load);
+			this.Closed += new System.EventHandler(this.F_SetOffset_Closed);
+			this.FormClosed += new System.Windows.Forms.FormClosedEventHandler(this.F_SetOffset_FormClosed);
 			this.GB_SequenceConfig.ResumeLayout(false);
 			this.GB_ModuleSelectionBox.ResumeLayout(false);
 			this.GB_ModuleSelectionBox.PerformLayout();
@@ -1464,7 +1464,7 @@ namespace SetOffset
 		}
 		//------------------------------------------------------
 		//------------------------------------------------------
-		private void F_Sequence_Load(object sender, System.EventArgs e)
+		private void F_SetOffset_Load(object sender, System.EventArgs e)
 		{  
 
 
@@ -1478,7 +1478,7 @@ namespace SetOffset
 											  CB_Sequence9,CB_Sequence10,CB_Sequence11,CB_Sequence12,CB_Sequence13,CB_Sequence14,CB_Sequence15};
 		}
 		//------------------------------------------------------
-		private void F_Sequence_Closed(object sender, System.EventArgs e)
+		private void F_SetOffset_Closed(object sender, System.EventArgs e)
 		{  
 
 			DisplayTimer.Enabled = false;
@@ -1885,7 +1885,7 @@ namespace SetOffset
 			TB_Values.Text=DisplayText;		
 		}
 
-        private void F_Sequence_FormClosed(object sender, FormClosedEventArgs e)
+        private void F_SetOffset_FormClosed(object sender, FormClosedEventArgs e)
         {
             // If a stop has already run, the socket is null and the stop button disabled, so this
             // only resets the controls.
