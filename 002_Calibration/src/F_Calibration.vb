@@ -156,9 +156,9 @@ Public Class F_Calibration
 
         Dim lp_AxisIndex As ULong
         Dim ul_ref_SensorQty As ULong
-        Dim ul_ref_Bit As ULong
+        Dim ul_ref_Feedback_CalStatus As ULong
+        Dim ul_ref_TransducerIndex As ULong
         Dim ul_ref_TypeValue As ULong
-        Dim ul_ref_Type As ULong
         Dim ul_ref_frequency As ULong
         Dim ul_reg_Impedance As ULong
         Dim ul_reg_NbrOfStates As ULong
@@ -197,10 +197,10 @@ Public Class F_Calibration
                 lp_AxisIndex = Convert.ToUInt64(i)
                 ' Only the name returned in bytearray2 is used. The other outputs are discarded.
                 MX_370x.TransducerGetTypeInformation(lp_AxisIndex, _
-                                                     ul_ref_TypeValue, _
+                                                     ul_ref_TransducerIndex, _
                                                      bytearray2, _
-                                                     ul_ref_Bit, _
-                                                     ul_ref_Type, _
+                                                     ul_ref_Feedback_CalStatus, _
+                                                     ul_ref_TypeValue, _
                                                      ul_ref_frequency, _
                                                      ul_reg_Impedance, _
                                                      sng_ExciterVoltage, _
@@ -243,7 +243,7 @@ Public Class F_Calibration
         Dim ul_reg_Impedance As ULong
         Dim ul_GainVoltageHz As ULong
         Dim ul_reg_Err As Integer
-        Dim ul_GainVoltageHz2 As Integer
+        Dim i_SysErrno As Integer
         Dim ul_ref_TransducerIndex As ULong
 
         TB_Values.Clear()
@@ -268,7 +268,7 @@ Public Class F_Calibration
                                                                        Convert.ToUInt64(CB_Channel.SelectedIndex), _
                                                                        sng_ref_Feedback_Range / 2, _
                                                                        Convert.ToUInt64(0), _
-                                                                       ul_GainVoltageHz2)  'not user controle
+                                                                       i_SysErrno)  'not user controle
 
             If ul_reg_Err <> 0 Then
                 TB_Values.Text = "CalibrationStart Error : " + ul_reg_Err.ToString

@@ -444,7 +444,7 @@ Public Class F_Sequence
 
     Private Sub B_StopSequence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_StopSequence.Click
         Dim erreur As Integer = 0
-        Dim NbOfAvailableSequence As Integer = 0
+        Dim SysErrno As Integer = 0
 
         DisplayTimer.Enabled = False
 
@@ -471,7 +471,7 @@ Public Class F_Sequence
         If (B_StopSequence.Enabled) Then
             ' close acq
             Try
-                erreur = MX_370x.TransducerStopAndReleaseSequence(NbOfAvailableSequence)
+                erreur = MX_370x.TransducerStopAndReleaseSequence(SysErrno)
                 If erreur <> 0 Then ' the value returned by the C function erreur variable must be equal to 0 in order to the function work corr00ectly.
                     MessageBox.Show("TransducerStopAndReleaseSequence Error : " + erreur.ToString(), _
                     "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -1420,17 +1420,17 @@ namespace SetOffset
 			double d_NominalVoltage;
 			double d_Sensibility;
 			double d_RangeMax;
-			UInt64 u64_ErrorCode;
+			UInt64 u64_TransducerSelectionIndex;
 
 			// SelectedIndex is -1 when nothing is selected.
 			u64_TransducerType = Convert.ToUInt64(CB_TransducerType.SelectedIndex);
 			this.TB_TransducerTypeInfo.Text="";
 
-			u64_ErrorCode=0;
+			u64_TransducerSelectionIndex=0;
 			try
 			{  
 				MX_370x.TransducerGetTypeInformation(u64_TransducerType,
-					out u64_ErrorCode,
+					out u64_TransducerSelectionIndex,
 					out ab_Name,
 					out u64_IsCalibrated,
 					out u64_TransducerClassType,
@@ -1442,7 +1442,7 @@ namespace SetOffset
 					);
 
 
-				TB_TransducerTypeInfo.Text  ="Transducer Selection Index : "+u64_ErrorCode.ToString();
+				TB_TransducerTypeInfo.Text  ="Transducer Selection Index : "+u64_TransducerSelectionIndex.ToString();
 				TB_TransducerTypeInfo.Text +=Environment.NewLine+"Name                                   : "+asciiEncoding.GetString(ab_Name);
 				TB_TransducerTypeInfo.Text +=Environment.NewLine+"Calibration status                  : "+u64_IsCalibrated.ToString();
 				TB_TransducerTypeInfo.Text +=Environment.NewLine+"Type Value                          : "+u64_TransducerClassType.ToString();
@@ -1458,9 +1458,9 @@ namespace SetOffset
 				TB_Values.Text=("Exception occur : "+ex.Message);
 			}
 
-			// The first out value is returned, and start passes it on as the transducer type
+			// The selection index is returned, and start passes it on as the transducer type
 			// index. It stays 0 if the call throws.
-			return u64_ErrorCode;
+			return u64_TransducerSelectionIndex;
 		}
 		//------------------------------------------------------
 		//------------------------------------------------------
@@ -1555,7 +1555,7 @@ namespace SetOffset
 			UInt64      u64_NbrDataBase=0;
 			System.Text.ASCIIEncoding asciiEncoding = new ASCIIEncoding();
 
-			UInt64      u64_DataBaseNameSize;
+			UInt64      u64_TransducerSelectionIndex;
 			byte[]		ab_DataBaseName = new byte[255];       
 			UInt64      u64_IsCalibrated = 0;
 			UInt64      u64_ClassType = 0;
@@ -1588,7 +1588,7 @@ namespace SetOffset
 				for (i=0; i<u64_NbrDataBase; i++)
 				{
 					MX_370x.TransducerGetTypeInformation(i,
-						out u64_DataBaseNameSize,
+						out u64_TransducerSelectionIndex,
 						out ab_DataBaseName,
 						out u64_IsCalibrated,
 						out u64_ClassType,
