@@ -66,7 +66,6 @@ Public Class F_Calibration
 
         Dim sng_ref_Feedback_Range As Double
         Dim sng_ExciterVoltage As Double
-        Dim ul_ref_GainVoltageFrequency As ULong
 
         Dim asc As System.Text.ASCIIEncoding = New System.Text.ASCIIEncoding
         Dim sng_ref_Sensibility As Double
@@ -161,7 +160,6 @@ Public Class F_Calibration
         Dim ul_ref_TypeValue As ULong
         Dim ul_ref_frequency As ULong
         Dim ul_reg_Impedance As ULong
-        Dim ul_reg_NbrOfStates As ULong
         Dim sng_ref_Feedback_Range As Double
         Dim sng_ExciterVoltage As Double
         Dim sng_ref_Sensibility As Double

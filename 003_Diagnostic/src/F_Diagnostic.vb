@@ -315,7 +315,6 @@ Public Class F_Diagnostic
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim nbyteread As Integer
         Dim id_HeartBeatBuffer As Byte() = New Byte(1) {}
-        Dim id_eventlen As Byte() = New Byte(1) {}
         Dim Buffer As Byte() = New Byte(255) {}
         Dim Status As Byte() = New Byte(1) {}
         Try

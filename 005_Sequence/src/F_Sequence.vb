@@ -343,12 +343,12 @@ Public Class F_Sequence
                 ' sequence) and edge plus 1 from bit 6 (rising 64, falling 128, both 192). Sequence
                 ' mode on a falling edge gives 2 + 128 = 130.
                 ulSequenceEvent = Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1
-                ulSequenceEvent += Convert.ToInt64(Convert.ToUInt64(CB_HardwareTriggerEdge.SelectedIndex) + 1) << 6
+                ulSequenceEvent += (Convert.ToUInt64(CB_HardwareTriggerEdge.SelectedIndex) + 1) << 6
             End If
             If CB_TriggerMask.SelectedIndex = 2 Then
                 ' Synchro trigger: trigger mode plus 1 from bit 8, so single shot gives 256 and
                 ' sequence 512; no edge bits are set.
-                ulSequenceEvent = Convert.ToInt64(Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1) << 8
+                ulSequenceEvent = (Convert.ToUInt64(CB_TriggerMode.SelectedIndex) + 1) << 8
             End If
             If CB_TriggerMode.SelectedIndex = 1 And CB_TriggerMask.SelectedIndex <> 0 Then
                 ulNbrOfSeqInEachTrigger = Convert.ToUInt64(TB_NbrOfSeqForEachTrigger.Text)

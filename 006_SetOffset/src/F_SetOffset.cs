@@ -1709,7 +1709,7 @@ namespace SetOffset
 					ab_ChannelList,
 					Convert.ToUInt64(CB_TimeDivision.Text),//Time division must be 5 or more									 
 					0,//TriggerMask
-					10,
+					Convert.ToUInt64(Client.NbrOfFrames),
 					0,
 					0,
 					0,
