@@ -1130,7 +1130,7 @@ namespace MinMax
 			Application.Run(new F_MinMax());
 		}
 		
-		#region Sub uL_GetNbrOfTransducerChannel
+		#region Sub ul_GetNbrOfTransducerChannel
 		/// <summary>
 		/// Reads the channel count from the module type string. Example: "MX3701-8-ABC" matches the
 		/// first pattern and gives 8. The patterns are not anchored, so they match anywhere in the

@@ -404,7 +404,7 @@ Public Class F_Sequence
             0, _
             0, _
             erreur)
-            If erreur Then ' the value returned by the C function erreur variable must be equal to 0 in order to the function work corr00ectly.
+            If erreur Then ' the value returned by the C function erreur variable must be equal to 0 in order to the function work correctly.
                 MessageBox.Show("TransducerInitAndStartSequence Error : " + erreur.ToString(), _
                 "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Try ' Exit the try block.
@@ -472,7 +472,7 @@ Public Class F_Sequence
             ' close acq
             Try
                 erreur = MX_370x.TransducerStopAndReleaseSequence(SysErrno)
-                If erreur <> 0 Then ' the value returned by the C function erreur variable must be equal to 0 in order to the function work corr00ectly.
+                If erreur <> 0 Then ' the value returned by the C function erreur variable must be equal to 0 in order to the function work correctly.
                     MessageBox.Show("TransducerStopAndReleaseSequence Error : " + erreur.ToString(), _
                     "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If

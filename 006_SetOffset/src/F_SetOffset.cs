@@ -1708,7 +1708,7 @@ namespace SetOffset
 					Convert.ToUInt64(CB_NbrOfChannels.SelectedItem),//NbrOfChannel,
 					ab_ChannelList,
 					Convert.ToUInt64(CB_TimeDivision.Text),//Time division must be 5 or more									 
-					0,//TriggerMask
+					0,//NbrOfSequence
 					Convert.ToUInt64(Client.NbrOfFrames),
 					0,
 					0,
